@@ -173,6 +173,7 @@ Public Class FF
     End Sub
 
     Private Sub nx_SelectedItemChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nx.SelectedItemChanged
+        If nx.SelectedIndex < 0 Then Exit Sub
         LOAD_SAVE.nxv = nx.SelectedIndex
         LOAD_SAVE.GRUZ()
     End Sub
@@ -249,14 +250,14 @@ Public Class FF
 
     Private Sub xCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xCopy.Click
 
-        M1.cpXar = M1.DD.Data(ListBox1.SelectedIndex).Data(nx.SelectedIndex)
+        M1.cpXar = M1.KopXar(M1.DD.Data(ListBox1.SelectedIndex).Data(nx.SelectedIndex))
         ' Paste stays disabled until something has been copied.
         xPaste.Enabled = True
     End Sub
 
     Private Sub xPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xPaste.Click
 
-        M1.DD.Data(ListBox1.SelectedIndex).Data(nx.SelectedIndex) = M1.cpXar
+        M1.DD.Data(ListBox1.SelectedIndex).Data(nx.SelectedIndex) = M1.KopXar(M1.cpXar)
         ' The grid is reloaded from the pasted set before SV saves it.
         LOAD_SAVE.GRUZ()
         OSNOVA.SV()

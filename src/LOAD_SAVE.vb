@@ -1,4 +1,6 @@
 Partial Module LOAD_SAVE
+    ' Index of the shown parameter set of the selected car.
+    Public nxv As Integer
 
     ''' <summary>
     ''' Copies every setting of one variant into the value column of FF.DG, one setting per row, in

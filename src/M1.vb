@@ -592,6 +592,16 @@ Module M1
 
     Public DD As FileData
     Public cpXar As XarData
+
+    ''' <summary>
+    ''' A copy of a set that shares no array with its source: Most, Des and Des48 are cloned.
+    ''' </summary>
+    Function KopXar(ByVal X As XarData) As XarData
+        X.Most = X.Most.Clone()
+        X.Des = X.Des.Clone()
+        X.Des48 = X.Des48.Clone()
+        Return X
+    End Function
     ''' <summary>
     ''' Description text, filled by ReadOpis and written by SaveOpis.
     ''' </summary>
@@ -1969,9 +1979,9 @@ Module M1
 
     ''' <summary>
     ''' Writes OpD in the Default code page. If the path exists and overwrite is False, it returns
-    ''' False without touching the disk. The buffer is resized to Len(OpD) + 1 bytes, so a
-    ''' 120-character OpD in a single-byte code page writes 121 bytes, the last one zero. A ReadOpis
-    ''' then SaveOpis round trip on the same file makes it one byte longer.
+    ''' False without touching the disk. The buffer is resized to the bytes GetBytes gave plus one,
+    ''' so a 120-byte OpD writes 121 bytes, the last one zero. A ReadOpis then SaveOpis round trip
+    ''' on the same file makes it one byte longer.
     ''' </summary>
     Function SaveOpis(ByVal path As String, ByVal overwrite As Boolean) As Boolean
         If IO.File.Exists(path) And overwrite = False Then
@@ -1982,10 +1992,8 @@ Module M1
             Using bs As New IO.FileStream(path, IO.FileMode.Create, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
                 Dim bw As New IO.BinaryWriter(bs)
                 buff = System.Text.Encoding.Default.GetBytes(OpD)
-                ' Upper bound Len(OpD) gives one byte more than the character count. Bytes
-                ' GetBytes produced beyond that count are cut, and missing ones are filled with
-                ' zero.
-                ReDim Preserve buff(Len(OpD))
+                ' Upper bound buff.Length keeps every byte GetBytes produced and adds one zero.
+                ReDim Preserve buff(buff.Length)
                 bw.Write(buff)
                 bs.Close()
             End Using

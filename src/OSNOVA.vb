@@ -29,7 +29,7 @@ Module OSNOVA
         ReadOpis("opis.ops")
 
         If Len(OpD) > 0 Then
-            aro = Split(OpD, vbCr)
+            aro = Split(OpD, ChrW(2) & ChrW(3) & ChrW(4) & ChrW(5))
             For r As Integer = 0 To FF.DG.Rows.Count - 1
                 FF.DG.Rows(r).Cells(3).Value = aro(r)
             Next

@@ -13,6 +13,7 @@ Friend Module RAZNOE
         Public s7X As String
     End Structure
     Sub LOAD_MENU_XARAKTER()
+        FF.nx.SelectedIndex = -1
         FF.nx.Items.Clear()
 
         For i As Integer = 1 To DD.Data(FF.ListBox1.SelectedIndex).CountOfSubItems
@@ -44,7 +45,7 @@ Friend Module RAZNOE
     Sub NEW_XAR()
         ReDim Preserve DD.Data(FF.ListBox1.SelectedIndex).Data(UBound(DD.Data(FF.ListBox1.SelectedIndex).Data) + 1)
         ' The new set starts as a duplicate of the currently selected set and is placed last.
-        DD.Data(FF.ListBox1.SelectedIndex).Data(UBound(DD.Data(FF.ListBox1.SelectedIndex).Data)) = DD.Data(FF.ListBox1.SelectedIndex).Data(FF.nx.SelectedIndex)
+        DD.Data(FF.ListBox1.SelectedIndex).Data(UBound(DD.Data(FF.ListBox1.SelectedIndex).Data)) = KopXar(DD.Data(FF.ListBox1.SelectedIndex).Data(FF.nx.SelectedIndex))
         DD.Data(FF.ListBox1.SelectedIndex).CountOfSubItems = DD.Data(FF.ListBox1.SelectedIndex).CountOfSubItems + 1
         ' The id follows the set count. For example, 2 sets give 4389*2+36 = 8814.
         DD.Data(FF.ListBox1.SelectedIndex).id = 4389 * DD.Data(FF.ListBox1.SelectedIndex).CountOfSubItems + 36
@@ -122,6 +123,7 @@ Friend Module RAZNOE
             ReDim Preserve DD.Data(UBound(DD.Data) + 1)
             ' The new vehicle starts from the selected vehicle's data and only gets a new name.
             DD.Data(UBound(DD.Data)) = DD.Data(FF.ListBox1.SelectedIndex)
+            DD.Data(UBound(DD.Data)).Data = Array.ConvertAll(Of XarData, XarData)(DD.Data(FF.ListBox1.SelectedIndex).Data, AddressOf KopXar)
             DD.CountOfItems = DD.CountOfItems + 1
 
             ' Pads the name with nulls to the fixed 32-character field. For example, "Car1" gets

@@ -305,7 +305,8 @@ Friend Module XAR_IMPORT_EXPORT
 					bw.Write(File.Data(i1).P158)
 					bw.Write(File.Data(i1).P159)
 					bw.Write(File.Data(i1).P160)
-					B = System.Text.Encoding.Default.GetBytes(Probel(File.Data(i1).Steklo1, File.Data(i1).Steklo1))
+					Call Probel(File.Data(i1).Steklo1, File.Data(i1).Steklo1)
+					B = System.Text.Encoding.Default.GetBytes(File.Data(i1).Steklo1)
 					' Each text field takes exactly 16 bytes. Longer encoded text is cut at the
 					' 16th byte, and shorter text is padded with zero bytes, so "abc" becomes 3
 					' bytes plus 13 zeros. Write(Byte()) adds no length prefix, which lets the
