@@ -284,8 +284,8 @@ Public Class FF
         If (ListBox1.Items.Count > 0) And (Len(poisk.Text) > 0) Then
             Dim lol, lol1 As Int32
             ' iB holds the index of the last match; each click resumes one item past it. A scan
-            ' that reaches the last item without a match resets iB to 0, so the second loop
-            ' rescans from the top. Matching ignores case.
+            ' that reaches the last item without a match, or a last match on the last item,
+            ' resets iB to 0, so the second loop rescans from the top. Matching ignores case.
             If (iB >= 0) And (iB <> ListBox1.Items.Count - 1) Then
                 iB = iB + 1
                 For lol = iB To ListBox1.Items.Count - 1
@@ -297,6 +297,8 @@ Public Class FF
                         If lol = ListBox1.Items.Count - 1 Then iB = 0
                     End If
                 Next
+            Else
+                iB = 0
             End If
 
             If iB = 0 Then

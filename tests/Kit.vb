@@ -13,11 +13,11 @@ Friend Module Kit
     Public Dir As String
 
     ''' <summary>
-    ''' Starts the program anew, as its users do, in an empty working folder that holds lang.txt and
-    ''' carcyclopedia.def when they are given.
+    ''' Starts the program anew, as its users do, in an empty working folder (or again in the last
+    ''' one) that holds lang.txt and carcyclopedia.def when they are given.
     ''' </summary>
-    Public Function Start(Optional lang As String = Nothing, Optional cyclopedia As Byte() = Nothing) As FF
-        Dir = IO.Path.Combine(IO.Path.GetTempPath(), "rham-tests", Guid.NewGuid().ToString("N"))
+    Public Function Start(Optional lang As String = Nothing, Optional cyclopedia As Byte() = Nothing, Optional again As Boolean = False) As FF
+        If Not again Then Dir = IO.Path.Combine(IO.Path.GetTempPath(), "rham-tests", Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Dir)
         Environment.CurrentDirectory = Dir
         If lang IsNot Nothing Then IO.File.WriteAllText("lang.txt", lang)
@@ -104,6 +104,21 @@ Friend Module Kit
         End Try
         Return said
     End Function
+
+    ''' <summary>Opens the .bin the tests share: Car_A with two sets, Car_B with one, Car_C with three.</summary>
+    Public Function OpenCars(f As FF) As String
+        Dim path = MakeBin("cars.bin", {("Car_A", {10.0F, 20.0F}), ("Car_B", {30.0F}), ("Car_C", {40.0F, 50.0F, 60.0F})})
+        Open(f, path)
+        Return path
+    End Function
+
+    ''' <summary>Types text into a cell of the grid, as the user does, and ends the edit.</summary>
+    Public Sub Edit(f As FF, row As Integer, column As Integer, text As String)
+        f.DG.CurrentCell = f.DG(column, row)
+        f.DG.BeginEdit(True)
+        f.DG.EditingControl.Text = text
+        f.DG.EndEdit()
+    End Sub
 
     ''' <summary>A value shown in the grid's value column.</summary>
     Public Function Shown(f As FF, row As Integer) As Single
