@@ -103,6 +103,8 @@ Partial Class FF
         'MenuStrip1
         '
         Me.MenuStrip1.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.OpToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.FaqToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.I), System.Windows.Forms.Keys)
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpToolStripMenuItem, Me.GfToolStripMenuItem, Me.FaqToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
@@ -114,7 +116,6 @@ Partial Class FF
         '
         Me.OpToolStripMenuItem.ForeColor = System.Drawing.Color.Black
         Me.OpToolStripMenuItem.Name = "OpToolStripMenuItem"
-        Me.OpToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
         Me.OpToolStripMenuItem.Size = New System.Drawing.Size(66, 20)
         Me.OpToolStripMenuItem.Text = "Открыть"
         '
@@ -144,7 +145,6 @@ Partial Class FF
         '
         Me.FaqToolStripMenuItem.ForeColor = System.Drawing.Color.Black
         Me.FaqToolStripMenuItem.Name = "FaqToolStripMenuItem"
-        Me.FaqToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.I), System.Windows.Forms.Keys)
         Me.FaqToolStripMenuItem.Size = New System.Drawing.Size(65, 20)
         Me.FaqToolStripMenuItem.Text = "Справка"
         '
