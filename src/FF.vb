@@ -284,8 +284,9 @@ Public Class FF
         If (ListBox1.Items.Count > 0) And (Len(poisk.Text) > 0) Then
             Dim lol, lol1 As Int32
             ' iB holds the index of the last match; each click resumes one item past it. A scan
-            ' that reaches the last item without a match, or a last match on the last item,
-            ' resets iB to 0, so the second loop rescans from the top. Matching ignores case.
+            ' that reaches the last item without a match, a last match on the last item, or a
+            ' new search text (iB = -1) sets iB to 0, so the second loop scans from the top.
+            ' Matching ignores case.
             If (iB >= 0) And (iB <> ListBox1.Items.Count - 1) Then
                 iB = iB + 1
                 For lol = iB To ListBox1.Items.Count - 1
@@ -316,7 +317,7 @@ Public Class FF
 
     Private Sub poisk_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles poisk.TextChanged
         ' Changing the search text restarts the search from the start of the list.
-        iB = 0
+        iB = -1
     End Sub
     Private Sub DG_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DG.CellContentClick
 

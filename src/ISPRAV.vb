@@ -37,7 +37,7 @@ Module ISPRAV
                                             ReDim Preserve .mb(4384)
                                             .DODO = 4385
                                         End If
-                                        If .mb.Length <> 4384 Then
+                                        If .mb.Length <> 4385 Then
                                             ReDim Preserve .mb(4384)
                                         End If
                                         If (Err.Number > 0) Then
@@ -64,7 +64,8 @@ Module ISPRAV
                 ' File is assigned only after a full parse, so a failure leaves the caller's value
                 ' unchanged.
                 File = File1
-                OK1 = True
+                ' A file that yields no car counts as unreadable, so it is not rewritten.
+                OK1 = File1.CountOfItems > 0
                 Return True
             Catch Ex As Exception
                 OK1 = False

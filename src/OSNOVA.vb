@@ -71,29 +71,32 @@ Module OSNOVA
 
     Sub test()
         FileOpen(9, FF.OpFile.FileName, OpenMode.Binary, OpenAccess.Read, OpenShare.Shared)
-        FileGet(9, KolMash, 5)
+        Try
+            FileGet(9, KolMash, 5)
 
 
 
-        ReDim DODO(KolMash)
-        For s As Integer = 0 To (KolMash - 1)
-            If s > 0 Then
-                FileGet(9, DODO(s), 13 + SumDodo)
-                SumDodo = SumDodo + 4 + DODO(s)
-            Else
-                FileGet(9, DODO(0), 9)
-                SumDodo = DODO(0)
-            End If
-        Next
+            ReDim DODO(KolMash)
+            For s As Integer = 0 To (KolMash - 1)
+                If s > 0 Then
+                    FileGet(9, DODO(s), 13 + SumDodo)
+                    SumDodo = SumDodo + 4 + DODO(s)
+                Else
+                    FileGet(9, DODO(0), 9)
+                    SumDodo = DODO(0)
+                End If
+            Next
 
-        For s As Integer = 0 To (KolMash - 1)
-            If (CLng(DODO(s) - 36)) / 4389 <> (CLng(DODO(s) - 36)) \ 4389 Then
+            For s As Integer = 0 To (KolMash - 1)
+                If (CLng(DODO(s) - 36)) / 4389 <> (CLng(DODO(s) - 36)) \ 4389 Then
 
-                MsgBox("Файл имеет нестандартную структуру.правильная работа в игре не гарантируется.Совет - заменить файл.", MsgBoxStyle.Exclamation, "Ошибка")
-                Exit For
-            End If
-        Next
-        FileClose(9)
+                    MsgBox("Файл имеет нестандартную структуру.правильная работа в игре не гарантируется.Совет - заменить файл.", MsgBoxStyle.Exclamation, "Ошибка")
+                    Exit For
+                End If
+            Next
+        Finally
+            FileClose(9)
+        End Try
 
     End Sub
 

@@ -35,9 +35,9 @@ Friend Module XAR_IMPORT_EXPORT
 	''' the settings file back to OpFile's path.
 	''' </summary>
 	Public Sub XAR_ZAGR() 'Загрузка файла
-		' ReadFileXar fills XAR only when the header matches, and GB reports whether it did.
-		Call ReadFileXar(FF.OpXar.FileName, XAR)
-		If GB = False Then
+		' ReadFileXar fills XAR only when the file exists (it returns True) and the header matches
+		' (GB stays False).
+		If ReadFileXar(FF.OpXar.FileName, XAR) And GB = False Then
 			' The imported record goes into the selected vehicle's selected slot before GRUZ and
 			' WriteFile run, so both see the new data. This needs a selection in both ListBox1 and
 			' nx, since an index of -1 is out of range.
@@ -1476,7 +1476,7 @@ Friend Module XAR_IMPORT_EXPORT
 				GB = True
 			End If
 		Else
-			' A missing file returns False and leaves both GB and File untouched.
+			' A missing file returns False with GB False and File untouched.
 			Return (False)
 		End If
 	End Function

@@ -45,8 +45,8 @@ Public Class CarTests
             f.Bpoisk.PerformClick()
             found.Add(f.ListBox1.SelectedIndex)
         Next
-        Assert.Equal({2, 0, 2}, found)
-        Assert.Equal(30.0F, Shown(f, 0))
+        Assert.Equal({0, 2, 0}, found)
+        Assert.Equal(10.0F, Shown(f, 0))
     End Sub
 
     ''' <summary>A carcyclopedia.def of 200-byte records: system name, two fields, real name, rest.</summary>
