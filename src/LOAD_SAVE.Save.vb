@@ -1,4 +1,3 @@
-Imports System.Drawing.Drawing2D
 Partial Module LOAD_SAVE
     ''' <summary>
     ''' Copies column 1 of every row of FF.DG into DD.Data(FF.ListBox1.SelectedIndex).Data(nxv),

@@ -1,7 +1,5 @@
 Option Explicit On
 
-Imports System.Text
-
 Module M1
 
     ''' <summary>

@@ -1,11 +1,8 @@
-Imports System.IO
-
 Module MIR
     'рус\англ
     Public YAZ As String
 
     'переводимые переменные
-    Public faf As String
     Public p01 As String
     Public p02 As String
     Public p03 As String

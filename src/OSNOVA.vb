@@ -1,9 +1,4 @@
-Imports System.Windows.Forms.DataGridView
-
-
 Module OSNOVA
-    Private buf As String
-    Private ar As String()
     Private aro As String()
     Public kt As Integer
     Private KolMash As Integer

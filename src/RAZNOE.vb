@@ -1,5 +1,4 @@
 Friend Module RAZNOE
-    Public RW As Boolean	  '—чтение запись
     Public Bfix1 As Boolean
     Private Cdex() As CarData
     Public car_name_sys() As String
@@ -198,7 +197,6 @@ Friend Module RAZNOE
                 ' The case-insensitive match replaces each system name with its display name from
                 ' the index file.
                 If StrComp(car_name_sys(i1), Tr1(0), vbTextCompare) = 0 Then
-                    If i2 = 0 Then i2 = 0
                     FF.ListBox1.Items.Item(i2) = (car_name_vigre(i1))
                 End If
             Next

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Text
 Friend Module XAR_IMPORT_EXPORT
 	''' <summary>
 	''' This flag is set True by ReadFileXar when a file is empty or has the wrong header. XAR_ZAGR
