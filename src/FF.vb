@@ -130,11 +130,11 @@ Public Class FF
         End If
 
     End Sub
-    Private Sub ЧитаемToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FaqToolStripMenuItem.Click
+    Private Sub FaqToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FaqToolStripMenuItem.Click
         AboutBox.Show()
     End Sub
 
-    Private Sub ОткрытьToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpToolStripMenuItem.Click
+    Private Sub OpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpToolStripMenuItem.Click
         ' Clearing the name first makes a cancelled dialog leave it empty, so nothing is opened.
         OpFile.FileName = ""
         OpFile.Filter = "*.bin|*.bin"
@@ -271,11 +271,11 @@ Public Class FF
         End If
     End Sub
 
-    Private Sub СистемныеИменаToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SysNameToolStripMenuItem.Click
+    Private Sub SysNameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SysNameToolStripMenuItem.Click
         RAZNOE.ZAMENA_IMEN0()
     End Sub
 
-    Private Sub РеальныеИменаToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RealNameToolStripMenuItem.Click
+    Private Sub RealNameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RealNameToolStripMenuItem.Click
         RAZNOE.ZAMENA_IMEN()
     End Sub
 
