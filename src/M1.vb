@@ -25,11 +25,11 @@ Module M1
     End Structure
 
     ''' <summary>
-    ''' One sub-item, 4421 bytes on disk: 52 bytes of Int32 (c2111, P118, P125 and one per Most
-    ''' record), 3128 bytes of Single, 73 single bytes, and 1168 bytes of 16-byte names (73 names).
+    ''' One sub-item, 4389 bytes on disk: 52 bytes of Int32 (c2111, P118, P125 and one per Most
+    ''' record), 3128 bytes of Single, 73 single bytes, and 1136 bytes of 16-byte names (71 names).
     ''' The field order follows the order ReadFile reads and WriteFile writes, with Most, Des and
-    ''' Des48 declared where their records sit in the file. Each String here is a 16-byte field on
-    ''' disk.
+    ''' Des48 declared where their records sit in the file. Each String here but FixString, which
+    ''' is not stored, is a 16-byte field on disk.
     ''' </summary>
     Public Structure XarData
         Dim c2111 As Integer
@@ -702,9 +702,9 @@ Module M1
 
     ''' <summary>
     ''' Layout: an Int32 header, an Int32 item count, then for each item an Int32 id, 32 name bytes,
-    ''' an Int32 sub-item count and that many 4421-byte sub-items, all numbers little-endian as
-    ''' BinaryReader reads them. For example, one item with two sub-items is 8 + 40 + 2 * 4421 =
-    ''' 8890 bytes. It returns False and leaves File untouched when the path does not exist.
+    ''' an Int32 sub-item count and that many 4389-byte sub-items, all numbers little-endian as
+    ''' BinaryReader reads them. For example, one item with two sub-items is 8 + 40 + 2 * 4389 =
+    ''' 8826 bytes. It returns False and leaves File untouched when the path does not exist.
     ''' </summary>
     Function ReadFile(ByVal Path As String, ByRef File As FileData) As Boolean
         Dim F As New FileData
